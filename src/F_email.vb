@@ -7,7 +7,7 @@ Public Class F_email
         ' F_access.
         If KeyAscii = 13 Then
             Dim MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text)
-            Dim Sc As SmtpClient = New SmtpClient("mail.vendor.example")
+            Dim Sc As SmtpClient = New SmtpClient()
             Sc.Send(MM)
             P_send.Visible = False
             Application.DoEvents()
@@ -26,7 +26,7 @@ Public Class F_email
     Private Sub P_send_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_send.Click
 
         Dim MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text)
-        Dim Sc As SmtpClient = New SmtpClient("mail.vendor.example")
+        Dim Sc As SmtpClient = New SmtpClient()
         ' Send blocks until the server replies; if it throws, this form stays shown.
         Sc.Send(MM)
         P_send.Visible = False

@@ -1,0 +1,78 @@
+Public Class FilesTests
+
+    <Fact>
+    Public Sub SecuredFileComesBackByteForByte()
+        Dim folder As String = NewTempFolder()
+        Dim original(999) As Byte
+        Call New Random(7).NextBytes(original)
+        File.WriteAllBytes(folder & "plain.bin", original)
+        enc_file_full("ann-Key", folder & "plain.bin", folder & "secured")
+        dec_file_full("ann-Key", folder & "back.bin", folder & "secured")
+        Assert.Equal(original, File.ReadAllBytes(folder & "back.bin"))
+    End Sub
+
+    <Fact>
+    Public Sub AddShowsALongPathShortened()
+        SignIn("ann", "secret1")
+        AddFile("C:\Users\ann\Documents\Quarterly reports\budget 2026 final.xlsx")
+        Dim row As DataGridViewRow = My.Forms.F_files.DataGridView1.Rows(0)
+        Assert.Equal("...\Documents\Quarterly reports\budget 2026 final.xlsx", row.Cells(0).Value)
+        Assert.Equal("Add", row.Cells(1).Value)
+        Assert.Equal("C:\Users\ann\Documents\Quarterly reports\budget 2026 final.xlsx", row.Cells(2).Value)
+        Assert.Equal("A", row.Cells(5).Value)
+        Assert.True(My.Forms.F_files.P_enter.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub RightClickRemovesTheCurrentRow()
+        SignIn("ann", "secret1")
+        Dim grid As DataGridView = My.Forms.F_files.DataGridView1
+        Fire(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 20, 40, 0))
+        AddFile("C:\first.txt")
+        AddFile("C:\second.txt")
+        Fire(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 40, 0))
+        Assert.Equal(2, grid.RowCount)
+        Fire(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 20, 40, 0))
+        Assert.Equal(1, grid.RowCount)
+        Assert.Equal("C:\second.txt", grid.Rows(0).Cells(2).Value)
+    End Sub
+
+    <Fact>
+    Public Sub SecureEncryptsEachAddedFileIntoTheFolder()
+        Dim folder As String = SignIn("ann", "secret1")
+        Dim source As String = NewTempFolder()
+        For n As Integer = 0 To 1
+            File.WriteAllText(source & "note" & n & ".txt", "note number " & n)
+            AddFile(source & "note" & n & ".txt")
+        Next
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        Dim lines() As String = File.ReadAllLines(folder & "par.fil")
+        For n As Integer = 0 To 1
+            Dim row As DataGridViewRow = My.Forms.F_files.DataGridView1.Rows(n)
+            Assert.Equal("Secured", row.Cells(1).Value)
+            dec_file_full("annsecret1", source & "back.txt", folder & row.Cells(3).Value)
+            Assert.Equal("note number " & n, File.ReadAllText(source & "back.txt"))
+            Assert.Equal(row.Cells(0).Value, dec("RENNERIX", lines(20 + 5 * n)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ExitCopiesTheCompanionOnlyAfterAFileWasSecured()
+        Dim folder As String = SignIn("ann", "secret1")
+        AddFile(NewTempFolder() & "nothing.txt")
+        File.WriteAllText(My.Forms.F_files.DataGridView1.Rows(0).Cells(2).Value, "")
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        Fire(My.Forms.F_files.P_exit, "OnClick", EventArgs.Empty)
+        Assert.True(My.Forms.F_end.Timer1.Enabled)
+        My.Forms.F_end.Timer1.Enabled = False
+        Assert.Equal(3000, My.Forms.F_end.Timer1.Interval)
+        Assert.True(My.Forms.F_end.Visible)
+        Assert.True(File.Exists(folder & "ObroVik Private.exe"))
+
+        folder = SignIn("ann", "secret1")
+        Fire(My.Forms.F_files.P_exit, "OnClick", EventArgs.Empty)
+        My.Forms.F_end.Timer1.Enabled = False
+        Assert.False(File.Exists(folder & "ObroVik Private.exe"))
+    End Sub
+
+End Class
