@@ -282,7 +282,7 @@ Module Main_Module
             t = 45
             dispname = "..." & Right(data_in, t)
 
-            While t <= Len(data_in)
+            While t < Len(data_in)
                 If Mid(data_in, Len(data_in) - t, 1) = "\" Then
                     dispname = "..." & Right(data_in, t + 1)
                     Exit While

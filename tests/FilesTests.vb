@@ -21,6 +21,10 @@ Public Class FilesTests
         Assert.Equal("C:\Users\ann\Documents\Quarterly reports\budget 2026 final.xlsx", row.Cells(2).Value)
         Assert.Equal("A", row.Cells(5).Value)
         Assert.True(My.Forms.F_files.P_enter.Enabled)
+
+        ' A long path with no backslash in it, as the file dialog gives here, keeps its last 45 characters.
+        AddFile("/home/ann/Documents/Quarterly reports/budget 2026 final.xlsx")
+        Assert.Equal("...ents/Quarterly reports/budget 2026 final.xlsx", My.Forms.F_files.DataGridView1.Rows(1).Cells(0).Value)
     End Sub
 
     <Fact>
