@@ -21,4 +21,16 @@ Public Class AccessTests
         Assert.False(My.Forms.F_access.Visible)
     End Sub
 
+    <Fact>
+    Public Sub ExitClosesThroughTheEndScreen()
+        My.Forms.F_end = Nothing
+        My.Forms.F_access.Show()
+        Fire(My.Forms.F_access.P_exit, "OnClick", EventArgs.Empty)
+        Assert.True(My.Forms.F_end.Timer1.Enabled)
+        My.Forms.F_end.Timer1.Enabled = False
+        Assert.Equal(3000, My.Forms.F_end.Timer1.Interval)
+        Assert.True(My.Forms.F_end.Visible)
+        Assert.False(My.Forms.F_access.Visible)
+    End Sub
+
 End Class

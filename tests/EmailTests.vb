@@ -18,7 +18,8 @@ Public Class EmailTests
                 End Try
             Next
             My.Forms.F_email = Nothing
-            My.Forms.F_email.Show()
+            Fire(My.Forms.F_access.P_email, "OnClick", EventArgs.Empty)
+            Assert.False(My.Forms.F_access.Visible)
             My.Forms.F_email.T_from.Text = "ann@example.org"
             My.Forms.F_email.T_user_comments.Text = "Please call me back."
             Fire(My.Forms.F_email.P_send, "OnClick", EventArgs.Empty)

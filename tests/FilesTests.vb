@@ -62,6 +62,7 @@ Public Class FilesTests
 
     <Fact>
     Public Sub ExitCopiesTheCompanionOnlyAfterAFileWasSecured()
+        My.Forms.F_end = Nothing
         Dim folder As String = SignIn("ann", "secret1")
         AddFile(NewTempFolder() & "nothing.txt")
         File.WriteAllText(My.Forms.F_files.DataGridView1.Rows(0).Cells(2).Value, "")
