@@ -64,8 +64,9 @@ Public Class FilesTests
     Public Sub ExitCopiesTheCompanionOnlyAfterAFileWasSecured()
         My.Forms.F_end = Nothing
         Dim folder As String = SignIn("ann", "secret1")
-        AddFile(NewTempFolder() & "nothing.txt")
-        File.WriteAllText(My.Forms.F_files.DataGridView1.Rows(0).Cells(2).Value, "")
+        Dim empty As String = NewTempFolder() & "empty.txt"
+        File.WriteAllText(empty, "")
+        AddFile(empty)
         Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
         Fire(My.Forms.F_files.P_exit, "OnClick", EventArgs.Empty)
         Assert.True(My.Forms.F_end.Timer1.Enabled)
