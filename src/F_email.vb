@@ -3,16 +3,20 @@ Public Class F_email
 
     Private Sub T_from_KeyPress(ByVal sender As Object, ByVal EventArgs2 As System.Windows.Forms.KeyPressEventArgs) Handles T_from.KeyPress
         KeyAscii = Asc(EventArgs2.KeyChar)
-        ' Enter sends without the length check, then End stops the program instead of returning to
-        ' F_access.
+        ' Enter sends without the length check, then returns to F_access as the send picture does.
         If KeyAscii = 13 Then
-            Dim MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text)
-            Dim Sc As SmtpClient = New SmtpClient()
-            Sc.Send(MM)
+            Try
+                Using MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As SmtpClient = New SmtpClient()
+                    Sc.Send(MM)
+                End Using
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             P_send.Visible = False
             Application.DoEvents()
             Me.Hide()
-            End
+            F_access.Show()
         End If
     End Sub
 
@@ -20,15 +24,22 @@ Public Class F_email
         ' The send picture appears only after more than eight characters.
         If Len(T_from.Text) > 8 Then
             P_send.Visible = True
+        Else
+            P_send.Visible = False
         End If
     End Sub
 
     Private Sub P_send_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_send.Click
 
-        Dim MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text)
-        Dim Sc As SmtpClient = New SmtpClient()
-        ' Send blocks until the server replies; if it throws, this form stays shown.
-        Sc.Send(MM)
+        ' Send blocks until the server replies; if it fails, the error is shown and this form stays.
+        Try
+            Using MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As SmtpClient = New SmtpClient()
+                Sc.Send(MM)
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         P_send.Visible = False
         Application.DoEvents()
         Me.Hide()

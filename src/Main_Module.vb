@@ -124,7 +124,7 @@ Module Main_Module
             c = p2 * kl + p1
             pc = c - pc
             c2 = pc
-            If c2 > 128 Then c2 = 128
+            If c2 > 255 Then c2 = 255
             If c2 < 9 Then c2 = 32
 
             op = op & Chr(c2)
@@ -160,7 +160,7 @@ Module Main_Module
     Public Sub set_variable()
         try_time = 0
         drive_location = My.Computer.FileSystem.SpecialDirectories.Desktop & "\ObroVik Confidential Files\"
-        data_location = Format(Now(), "dd MMM yyyy hhmm") & "\"
+        data_location = Format(Now(), "dd MMM yyyy HHmm") & "\"
         F_access.T_folder.Text = data_location
         version_no = Application.ProductVersion.ToString
         sec_files_no = 0
@@ -292,6 +292,7 @@ Module Main_Module
         End If
 
         F_files.DataGridView1.Rows.Add(New Object() {dispname, "Add", data_in, data_out, Now(), "A"})
+        If F_files.DataGridView1.RowCount >= 46 Then F_files.P_add.Enabled = False
         F_files.DataGridView1.ClearSelection()
         F_files.P_enter.BackgroundImage = My.Resources.tickENABLED
         F_files.P_enter.Enabled = True
@@ -313,9 +314,11 @@ Module Main_Module
 
             If Strings.Right(F_files.DataGridView1.Rows.Item(t_cell).Cells(5).Value, 1) = "A" Then
                 file_in = F_files.DataGridView1.Rows.Item(t_cell).Cells(2).Value
-                random_file()
-                date_time_only()
-                file_dat = drive_location & data_location & random_str & dt_only
+                Do
+                    random_file()
+                    date_time_only()
+                    file_dat = drive_location & data_location & random_str & dt_only
+                Loop While File.Exists(file_dat)
                 save_data()
                 file_out = random_str & dt_only
                 F_files.DataGridView1.Rows.Item(t_cell).Cells(1).Value = "Processing"
@@ -336,11 +339,12 @@ Module Main_Module
 
                 On Error Resume Next
                 My.Computer.FileSystem.DeleteFile(file_dat)
+                On Error GoTo 0
             End If
 
             If Strings.Right(F_files.DataGridView1.Rows.Item(t_cell).Cells(5).Value, 1) = "S" Then
                 file_in = F_files.DataGridView1.Rows.Item(t_cell).Cells(2).Value
-                file_dat = F_files.DataGridView1.Rows.Item(t_cell).Cells(3).Value
+                file_dat = drive_location & data_location & F_files.DataGridView1.Rows.Item(t_cell).Cells(3).Value
                 F_files.DataGridView1.Rows.Item(t_cell).Cells(1).Value = "Processing"
                 F_files.L_work.Text = "Working on .." & F_files.DataGridView1.Rows.Item(t_cell).Cells(0).Value
                 enc_file_full(passwd, file_in, file_dat)
@@ -420,7 +424,7 @@ Module Main_Module
             t_data = ((i1 + 1) * 5) + 19 + 1
         Next
 
-        For i1 As Integer = t_data To 200 Step 5
+        For i1 As Integer = t_data To 245 Step 5
             random_string()
             print_data(i1) = "00000" & random_str
         Next
@@ -520,7 +524,10 @@ Module Main_Module
         Application.DoEvents()
         Exit Sub
 pass1:
-        Resume Next
+        Dim failure As Exception = Err.GetException()
+        FileClose(1)
+        If fs IsNot Nothing Then fs.Close()
+        Throw failure
 
     End Sub
 
@@ -585,7 +592,7 @@ pass1:
         Dim tab4 As String = ""
         t = 20
 
-        While t <= 150
+        While t <= 245
             If Strings.Left(print_data((t)), 5) <> "00000" Then
                 tab0 = dec(passwd, print_data(t))
                 tab1 = dec(passwd, print_data(t + 1))

@@ -30,9 +30,30 @@ Public Class EmailTests
             Assert.Contains("Please call me back.", message)
             Assert.False(My.Forms.F_email.Visible)
             Assert.True(My.Forms.F_access.Visible)
+
+            ' Enter in the sender box sends too, and returns to the access screen the same way.
+            Fire(My.Forms.F_access.P_email, "OnClick", EventArgs.Empty)
+            Fire(My.Forms.F_email.T_from, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Equal(2, Directory.GetFiles(Path.Combine(maildir, "new")).Length)
+            Assert.False(My.Forms.F_email.Visible)
+            Assert.True(My.Forms.F_access.Visible)
         Finally
             server.Kill()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AFailedSendIsShownAndTheFormStays()
+        My.Forms.F_email = Nothing
+        Fire(My.Forms.F_access.P_email, "OnClick", EventArgs.Empty)
+        ' No mail server listens where tests/App.config points.
+        My.Forms.F_email.T_from.Text = "ann@example.org"
+        Assert.Equal(1, MessageBoxesShownBy(Sub() Fire(My.Forms.F_email.P_send, "OnClick", EventArgs.Empty)))
+        Assert.True(My.Forms.F_email.Visible)
+        ' Enter in an empty sender box.
+        My.Forms.F_email.T_from.Text = ""
+        Assert.Equal(1, MessageBoxesShownBy(Sub() Fire(My.Forms.F_email.T_from, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))))
+        Assert.True(My.Forms.F_email.Visible)
     End Sub
 
     <Fact>

@@ -61,6 +61,70 @@ Public Class FilesTests
     End Sub
 
     <Fact>
+    Public Sub FortySixFilesAreKeptAndLoadBack()
+        Dim folder As String = SignIn("ann", "secret1")
+        Dim source As String = NewTempFolder()
+        For n As Integer = 1 To 46
+            File.WriteAllText(source & "résumé " & n & ".txt", "cv " & n)
+            AddFile(source & "résumé " & n & ".txt")
+        Next
+        ' The parameter file has room for 46 entries before the user's own lines.
+        Assert.False(My.Forms.F_files.P_add.Enabled)
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        Assert.Equal(47, Directory.GetFiles(folder).Length)
+        Assert.Equal("ann", dec("rennerix", File.ReadAllLines(folder & "par.fil")(250)))
+        Dim grid As DataGridView = My.Forms.F_files.DataGridView1
+        grid.Rows.Clear()
+        passwd = "RENNERIX"
+        load_file_data()
+        Assert.Equal(46, grid.RowCount)
+        Assert.Equal(source & "résumé 46.txt", grid.Rows(45).Cells(2).Value)
+    End Sub
+
+    <Fact>
+    Public Sub ResecuringARowRewritesItsFileInTheFolder()
+        Dim folder As String = SignIn("ann", "secret1")
+        Dim source As String = NewTempFolder() & "note.txt"
+        File.WriteAllText(source, "first")
+        AddFile(source)
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        Dim row As DataGridViewRow = My.Forms.F_files.DataGridView1.Rows(0)
+        File.WriteAllText(source, "second")
+        row.Cells(5).Value = "S"
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        dec_file_full("annsecret1", source & ".back", folder & row.Cells(3).Value)
+        Assert.Equal("second", File.ReadAllText(source & ".back"))
+    End Sub
+
+    <Fact>
+    Public Sub AFailedStepStopsTheRunAndLeavesTheOriginal()
+        SignIn("ann", "secret1")
+        Dim source As String = NewTempFolder()
+        File.WriteAllText(source & "old.txt", "old")
+        File.WriteAllText(source & "gone.txt", "gone")
+        AddFile(source & "old.txt")
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        Dim grid As DataGridView = My.Forms.F_files.DataGridView1
+        ' A row marked for removal, then a row whose file was deleted after it was added.
+        grid.Rows(0).Cells(5).Value = "D"
+        AddFile(source & "gone.txt")
+        File.Delete(source & "gone.txt")
+        Assert.ThrowsAny(Of Exception)(Sub() Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty))
+        Assert.Equal("Processing", grid.Rows(1).Cells(1).Value)
+
+        ' A row marked for restoring whose secured copy is damaged.
+        Dim folder As String = SignIn("ann", "secret1")
+        File.WriteAllText(source & "mine.txt", "my own words")
+        AddFile(source & "mine.txt")
+        Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty)
+        grid = My.Forms.F_files.DataGridView1
+        File.WriteAllText(folder & grid.Rows(0).Cells(3).Value, "not secured!")
+        grid.Rows(0).Cells(5).Value = "R"
+        Assert.ThrowsAny(Of Exception)(Sub() Fire(My.Forms.F_files.P_enter, "OnClick", EventArgs.Empty))
+        Assert.Equal("my own words", File.ReadAllText(source & "mine.txt"))
+    End Sub
+
+    <Fact>
     Public Sub ExitCopiesTheCompanionOnlyAfterAFileWasSecured()
         My.Forms.F_end = Nothing
         Dim folder As String = SignIn("ann", "secret1")

@@ -27,6 +27,25 @@ Module TestSupport
         Return drive_location & data_location
     End Function
 
+    ''' <summary>Runs the action, closing each message box that it shows; returns how many it showed.</summary>
+    Function MessageBoxesShownBy(ByVal action As Action) As Integer
+        Dim boxes As New List(Of Form)
+        Dim closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                        If Not boxes.Contains(box) Then boxes.Add(box)
+                                        box.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Dispose()
+        End Try
+        Return boxes.Count
+    End Function
+
     ''' <summary>Picks a file in F_files' file dialog.</summary>
     Sub AddFile(ByVal file As String)
         My.Forms.F_files.OpenFileDialog1.FileName = file
