@@ -494,7 +494,7 @@ Module Main_Module
 
         While Not EOF(1)
             Application.DoEvents()
-            Input(1, data_in)
+            data_in = LineInput(1)
             t = 1
             data_dec = ""
             outBuff_count = 0

@@ -6,8 +6,8 @@ Public Class FilesTests
         Dim original(999) As Byte
         Call New Random(7).NextBytes(original)
         File.WriteAllBytes(folder & "plain.bin", original)
-        enc_file_full("ann-Key", folder & "plain.bin", folder & "secured")
-        dec_file_full("ann-Key", folder & "back.bin", folder & "secured")
+        enc_file_full("Ann Smith, Key", folder & "plain.bin", folder & "secured")
+        dec_file_full("Ann Smith, Key", folder & "back.bin", folder & "secured")
         Assert.Equal(original, File.ReadAllBytes(folder & "back.bin"))
     End Sub
 
