@@ -1,8 +1,8 @@
 Imports System.Net.Mail
 Public Class F_email
 
-    Private Sub T_from_KeyPress(ByVal sender As Object, ByVal EventArgs2 As System.Windows.Forms.KeyPressEventArgs) Handles T_from.KeyPress
-        KeyAscii = Asc(EventArgs2.KeyChar)
+    Private Sub T_from_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T_from.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         ' Enter sends without the length check, then returns to F_access as the send picture does.
         If KeyAscii = 13 Then
             Try

@@ -20,7 +20,7 @@ Public Class F_files
         Me.Hide()
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_add.Click
+    Private Sub P_add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_add.Click
         Me.OpenFileDialog1.ShowDialog()
     End Sub
 
@@ -46,13 +46,13 @@ Public Class F_files
 
     End Sub
 
-    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown
         ' Left gives 1, right 2 and middle 4, so only a left click returns early. Any other button
         ' removes the current row.
-        Dim intButton As Short = eventArgs.Button \ &H100000
+        Dim intButton As Short = e.Button \ &H100000
         Dim intShift As Short = Control.ModifierKeys \ &H10000
-        Dim sngX As Single = PixelsToTwipsX(eventArgs.X)
-        Dim sngY As Single = PixelsToTwipsY(eventArgs.Y)
+        Dim sngX As Single = PixelsToTwipsX(e.X)
+        Dim sngY As Single = PixelsToTwipsY(e.Y)
         If intButton = 1 Then Exit Sub
         DataGridView1.ClearSelection()
         P_add.BackgroundImage = My.Resources.folder_add

@@ -7,7 +7,7 @@ Public Class F_start
     ''' <summary>
     ''' The timer disables itself, so F_access is shown only once.
     ''' </summary>
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles waitime.Tick
+    Private Sub waitime_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles waitime.Tick
         F_access.Show()
         Me.Hide()
         F_access.Refresh()

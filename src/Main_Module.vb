@@ -369,8 +369,8 @@ Module Main_Module
                 orig_folder = ""
                 orig_path = F_files.DataGridView1.Rows.Item(t_cell).Cells(2).Value
                 orig_folder = F_files.DataGridView1.Rows.Item(t_cell).Cells(3).Value
-                Dim folder_exists As Boolean = My.Computer.FileSystem.FileExists(orig_path)
-                If folder_exists = True Then
+                Dim file_exists As Boolean = My.Computer.FileSystem.FileExists(orig_path)
+                If file_exists = True Then
                     My.Computer.FileSystem.DeleteFile(orig_path)
                     Application.DoEvents()
                     My.Computer.FileSystem.CopyFile(file_dat, orig_path)
@@ -439,8 +439,8 @@ Module Main_Module
     End Sub
 
     Public Sub dec_file_full(ByRef key As String, ByRef o_file As String, ByRef i_file As String)
-        Dim folder_exists As Boolean = My.Computer.FileSystem.FileExists(o_file)
-        If folder_exists = True Then
+        Dim file_exists As Boolean = My.Computer.FileSystem.FileExists(o_file)
+        If file_exists = True Then
             My.Computer.FileSystem.DeleteFile(o_file)
         End If
         Dim file_size As Long
