@@ -6,7 +6,7 @@ Public Class F_email
         ' Enter sends without the length check, then returns to F_access as the send picture does.
         If KeyAscii = 13 Then
             Try
-                Using MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As SmtpClient = New SmtpClient()
+                Using MM As New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As New SmtpClient()
                     Sc.Send(MM)
                 End Using
             Catch ex As Exception
@@ -33,7 +33,7 @@ Public Class F_email
 
         ' Send blocks until the server replies; if it fails, the error is shown and this form stays.
         Try
-            Using MM As MailMessage = New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As SmtpClient = New SmtpClient()
+            Using MM As New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As New SmtpClient()
                 Sc.Send(MM)
             End Using
         Catch ex As Exception

@@ -50,9 +50,6 @@ Public Class F_files
         ' Left gives 1, right 2 and middle 4, so only a left click returns early. Any other button
         ' removes the current row.
         Dim intButton As Short = e.Button \ &H100000
-        Dim intShift As Short = Control.ModifierKeys \ &H10000
-        Dim sngX As Single = PixelsToTwipsX(e.X)
-        Dim sngY As Single = PixelsToTwipsY(e.Y)
         If intButton = 1 Then Exit Sub
         DataGridView1.ClearSelection()
         P_add.BackgroundImage = My.Resources.folder_add

@@ -162,7 +162,7 @@ Module Main_Module
         drive_location = My.Computer.FileSystem.SpecialDirectories.Desktop & "\ObroVik Confidential Files\"
         data_location = Format(Now(), "dd MMM yyyy HHmm") & "\"
         F_access.T_folder.Text = data_location
-        version_no = Application.ProductVersion.ToString
+        version_no = Application.ProductVersion
         sec_files_no = 0
 
 
@@ -355,7 +355,6 @@ Module Main_Module
 
             If Strings.Right(F_files.DataGridView1.Rows.Item(t_cell).Cells(5).Value, 1) = "R" Then
                 Dim orig_path As String = ""
-                Dim orig_folder As String = ""
                 file_in = F_files.DataGridView1.Rows.Item(t_cell).Cells(3).Value
                 file_in = drive_location & data_location & file_in
                 file_dat = drive_location & data_location & "temp"
@@ -365,10 +364,7 @@ Module Main_Module
                 F_files.DataGridView1.Rows.Item(t_cell).Cells(1).Value = "Restored  " & Format(Now(), "(dd MMM yy)")
                 F_files.DataGridView1.Rows.Item(t_cell).Cells(4).Value = Now()
                 F_files.DataGridView1.Rows.Item(t_cell).Cells(5).Value = "r"
-                orig_path = ""
-                orig_folder = ""
                 orig_path = F_files.DataGridView1.Rows.Item(t_cell).Cells(2).Value
-                orig_folder = F_files.DataGridView1.Rows.Item(t_cell).Cells(3).Value
                 Dim file_exists As Boolean = My.Computer.FileSystem.FileExists(orig_path)
                 If file_exists = True Then
                     My.Computer.FileSystem.DeleteFile(orig_path)
@@ -444,17 +440,10 @@ Module Main_Module
             My.Computer.FileSystem.DeleteFile(o_file)
         End If
         Dim file_size As Long
-        Dim data_out(2000) As Byte
         Dim data_in As String
-        Dim data_dec As String
         Dim fs As System.IO.FileStream
         Dim outBuffer(4000) As Byte
         Dim outBuff_count As Long = 0
-        Dim terminator(3) As Byte 'File terminator
-        terminator(0) = 244
-        terminator(1) = 123
-        terminator(2) = 56
-        terminator(3) = 34
 
         F_files.ProgressBar1.Minimum = 0
         F_files.ProgressBar1.Maximum = 100
@@ -479,7 +468,6 @@ Module Main_Module
         file_size = My.Computer.FileSystem.GetFileInfo(i_file).Length
 
         On Error GoTo pass1
-        data_dec = ""
         data_in = ""
 
         outBuff_count = 0
@@ -488,7 +476,6 @@ Module Main_Module
 
         pc = 1
         c2 = 0
-        Dim temp_pass() As Byte = terminator
 
         FileOpen(1, i_file, OpenMode.Input)
 
@@ -496,7 +483,6 @@ Module Main_Module
             Application.DoEvents()
             data_in = LineInput(1)
             t = 1
-            data_dec = ""
             outBuff_count = 0
             While t <= Len(data_in)
                 F_files.ProgressBar1.Value = (li / file_size) * 100
@@ -561,7 +547,7 @@ pass1:
         For li = 0 To fil_size - 1
             F_files.ProgressBar1.Value = (li / fil_size) * 100
             Application.DoEvents()
-            c = CShort(file_stream(li).ToString())
+            c = file_stream(li)
             c2 = pc + c
             pc = c
             p1 = c2 Mod kl
@@ -593,7 +579,7 @@ pass1:
         t = 20
 
         While t <= 245
-            If Strings.Left(print_data((t)), 5) <> "00000" Then
+            If Strings.Left(print_data(t), 5) <> "00000" Then
                 tab0 = dec(passwd, print_data(t))
                 tab1 = dec(passwd, print_data(t + 1))
                 tab2 = dec(passwd, print_data(t + 2))

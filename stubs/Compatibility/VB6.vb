@@ -22,19 +22,4 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
     End Class
 
-    ''' <summary>Screen pixels to twips (1440 a logical inch) at the screen's resolution.</summary>
-    Public Module Support
-        Public Function PixelsToTwipsX(ByVal X As Double) As Double
-            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
-                Return X * 1440 / g.DpiX
-            End Using
-        End Function
-
-        Public Function PixelsToTwipsY(ByVal Y As Double) As Double
-            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
-                Return Y * 1440 / g.DpiY
-            End Using
-        End Function
-    End Module
-
 End Namespace
