@@ -4,7 +4,7 @@ Public Class F_email
     Private Sub T_from_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T_from.KeyPress
         KeyAscii = Asc(e.KeyChar)
         ' Enter sends without the length check, then returns to F_access as the send picture does.
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Enter Then
             Try
                 Using MM As New MailMessage(T_from.Text, L_to.Text, T_TEXT.Text, T_user_comments.Text), Sc As New SmtpClient()
                     Sc.Send(MM)
